@@ -1,0 +1,26 @@
+Namespace DTO
+''' <summary>
+''' Holds the same address fields as Cidade, plus cod, status and acao.
+''' </summary>
+Public Class Endereco
+    Public Property cod As Integer
+    Public Property loja As Integer
+    Public Property cep As Integer
+    Public Property logradouro As String
+    Public Property numero As Integer
+    Public Property complemento As String
+    Public Property bairro As String
+    Public Property cidade As String
+    Public Property uf As String
+    Public Property tipo As String
+    ''' <summary>
+    ''' These owner codes default to 0 when not set.
+    ''' </summary>
+    Public Property codCliente As Integer
+    Public Property codFornecedor As Integer
+    Public Property codFuncionario As Integer
+    Public Property status As Integer
+    Public Property acao As Byte
+
+End Class
+End Namespace

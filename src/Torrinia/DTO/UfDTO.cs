@@ -1,0 +1,9 @@
+namespace Torrinia.DTO
+{
+    /// <summary>
+    /// Empty internal class with no members.
+    /// </summary>
+    class UfDTO
+    {
+    }
+}
