@@ -1,20 +1,11 @@
 Namespace DTO
-Public Class Cliente
+Partial Public Class Cliente
 #Region "Atributos"
-    Public Property cod As Integer
     Public Property ref As Integer
-    Public Property tipo As String
-    Public Property documento As String
     Public Property razao As String
     Public Property fantasia As String
     Public Property rg As String
-    ''' <summary>
-    ''' The constructor leaves this Nothing, unlike enderecos.
-    ''' </summary>
-    Public Property contato As Contato
-    Public Property status As Integer
     Public Property enderecos As List(Of Endereco)
-    Public Property acao As Byte
 #End Region
 
 #Region "Construtor"

@@ -1,5 +1,5 @@
 Namespace DTO
-Public Class Cliente
+Partial Public Class Cliente
     Public Property cod As Integer
     Public Property loja As Integer
     Public Property tipo As String
