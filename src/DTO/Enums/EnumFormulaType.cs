@@ -12,6 +12,10 @@ namespace DTO.Enums
         [Description("Gán giá trị")]
         FixValue = 1,
         [Description("Hệ thống xử lí")]
-        HandleBySystem = 2
+        HandleBySystem = 2,
+        [Description("Nhãn")]
+        Label = 3,
+        [Description("Biểu tượng")]
+        Icon = 4
     }
 }

@@ -1,6 +1,7 @@
 using System;
 using DTO.Enums;
 using DTO.Interfaces;
+using EnumAlarmState = DTO.Enums.EnumAlarmState;
 
 namespace DTO.Implements
 {

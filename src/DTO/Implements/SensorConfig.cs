@@ -1,6 +1,8 @@
 using System;
 using DTO.Enums;
 using DTO.Interfaces;
+using EnumAlarmState = DTO.Enums.EnumAlarmState;
+using EnumLockControlState = DTO.Enums.EnumLockControlState;
 
 namespace DTO.Implements
 {

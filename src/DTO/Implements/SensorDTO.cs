@@ -1,6 +1,8 @@
 using DTO.Enums;
 using DTO.Interfaces;
 using System;
+using EnumAlarmState = DTO.Enums.EnumAlarmState;
+using EnumLockControlState = DTO.Enums.EnumLockControlState;
 
 namespace DTO.Implements
 {
@@ -10,6 +12,9 @@ namespace DTO.Implements
     /// </summary>
     public class SensorDTO  : ISensorConfig, ISensorBaseInfomation, ISensorBaseValue, ISensorMoreInfomation, ISensorHoverInfomation
     {
+        public string Name { get; set; }
+        public string Group { get; set; }
+        public bool? IsOff { get; set; }
         public string Position { get; set; }
         public Guid ID { get; set; }
         public string Central { get; set; }
@@ -26,11 +31,11 @@ namespace DTO.Implements
         public string Status { get; set; }
         public string DescriptionOfAlarmReceiver { get; set; }
         public string SwitchedOfElectricEqipment { get; set; }
-        public string PA_AGCHannels { get; set; }
+        public string PA_AGChannels { get; set; }
         public string PA_AOChannels { get; set; }
         public string Remarks { get; set; }
         public string OutputsAlarms { get; set; }
-        public string UpdateTime { get; set; }
+        public DateTime? UpdateTime { get; set; }
         /// <summary>
         /// Read-only and rebuilt on every read from AG and Status. For example, AG 12.5 with Status
         /// "Alarm" gives "AG 12.5 Alarm". A null AG or Status formats as empty text, leaving a
@@ -49,10 +54,10 @@ namespace DTO.Implements
         public double? APSValue { get; set; }
         public DateTime CreateTime { get; set; }
         public int? TimeReader { get; set; }
-        public eAlarmState? AO_Alarm { get; set; }
-        public eAlarmState? AG_Alarm { get; set; }
-        public eAlarmState? APS_Alarm { get; set; }
-        public eAlarmState? UW_Alarm { get; set; }
+        public EnumAlarmState? AO_Alarm { get; set; }
+        public EnumAlarmState? AG_Alarm { get; set; }
+        public EnumAlarmState? APS_Alarm { get; set; }
+        public EnumAlarmState? UW_Alarm { get; set; }
         public EnumLockControlState? LockControlState1 { get; set; }
         public EnumLockControlState? LockControlState2 { get; set; }
         public EnumSwitchingOffType? SwitchingOffType { get; set; }

@@ -16,10 +16,10 @@ namespace DTO.Interfaces
         string RangeMedium { get; set; }
         double? AG { get; set; }
         double? AO { get; set; }
-        EnumAlarmState AG_Alarm { get; set; }
-        EnumAlarmState AO_Alarm { get; set; }
-        EnumAlarmState APS_Alarm { get; set; }
-        EnumAlarmState UW_Alarm { get; set; }
+        Enums.EnumAlarmState AG_Alarm { get; set; }
+        Enums.EnumAlarmState AO_Alarm { get; set; }
+        Enums.EnumAlarmState APS_Alarm { get; set; }
+        Enums.EnumAlarmState UW_Alarm { get; set; }
         string ControlTimeReader { get; set; }
         string RawValue { get; set; }
         string Detector { get; set; }

@@ -7,7 +7,7 @@ namespace DTO.Interfaces
     /// </summary>
     public interface ISendorValue
     {
-        EnumAlarmState AlarmState { get; }
+        eAlarmState AlarmState { get; }
         eAlarmType AlarmType { get; }
         double? ConfigValue { get; }
         double? Value { get; }

@@ -12,12 +12,12 @@ namespace DTO.Interfaces
         double? Value { get; set; }
         string RawValue { get; set; }
         DateTime CreateTime { get; set; }
-        EnumAlarmState? AO_Alarm { get; set; }
-        EnumAlarmState? AG_Alarm { get; set; }
-        EnumAlarmState? APS_Alarm { get; set; }
-        EnumAlarmState? UW_Alarm { get; set; }
-        EnumLockControlState? LockControlState1 { get; set; }
-        EnumLockControlState? LockControlState2 { get; set; }
+        Enums.EnumAlarmState? AO_Alarm { get; set; }
+        Enums.EnumAlarmState? AG_Alarm { get; set; }
+        Enums.EnumAlarmState? APS_Alarm { get; set; }
+        Enums.EnumAlarmState? UW_Alarm { get; set; }
+        Enums.EnumLockControlState? LockControlState1 { get; set; }
+        Enums.EnumLockControlState? LockControlState2 { get; set; }
         EnumCalibMode? CalibMode { get; set; }
         EnumChartCase? ChartCase{ get; set; }
     }

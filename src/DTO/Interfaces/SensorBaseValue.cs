@@ -13,12 +13,12 @@ namespace DTO.Interfaces
         public string RawValue { get; set; }
         public DateTime CreateTime { get; set; }
 
-        public EnumAlarmState? AO_Alarm { get; set; }
-        public EnumAlarmState? AG_Alarm { get; set; }
-        public EnumAlarmState? APS_Alarm { get; set; }
-        public EnumAlarmState? UW_Alarm { get; set; }
-        public EnumLockControlState? LockControlState1 { get; set; }
-        public EnumLockControlState? LockControlState2 { get; set; }
+        public Enums.EnumAlarmState? AO_Alarm { get; set; }
+        public Enums.EnumAlarmState? AG_Alarm { get; set; }
+        public Enums.EnumAlarmState? APS_Alarm { get; set; }
+        public Enums.EnumAlarmState? UW_Alarm { get; set; }
+        public Enums.EnumLockControlState? LockControlState1 { get; set; }
+        public Enums.EnumLockControlState? LockControlState2 { get; set; }
         public EnumCalibMode? CalibMode { get; set; }
         public EnumChartCase? ChartCase { get; set; }
         public Guid ID { get; set; }

@@ -3,6 +3,9 @@ using System.Linq;
 using DatabaseEntity.dbKSP3;
 using DTO.Enums;
 using DTO.Interfaces;
+using EnumAlarmState = DTO.Enums.EnumAlarmState;
+using EnumLockControlState = DTO.Enums.EnumLockControlState;
+using eAlarmType = DTO.Enums.eAlarmType;
 
 namespace DTO.ModelHelpers
 {
