@@ -13,14 +13,14 @@ namespace DTO.Implements
 
         public static readonly byte[] HasNewDataReplay = new byte[] { (byte)EnumComunicate.HasNewDataReplay };
 
-        public static EnumComunicate GetComunicateType(byte[] dataRedeivered)
+        public static EnumComunicate GetComunicateType(byte[] dataReceived)
         {
             var type = EnumComunicate.NotDefine;
             // Any packet other than exactly one byte gives NotDefine. A null array throws here. A
             // single byte that matches no member is cast through unchecked.
-            if (dataRedeivered.Length == 1)
+            if (dataReceived.Length == 1)
             {
-                type = (EnumComunicate) dataRedeivered[0];
+                type = (EnumComunicate) dataReceived[0];
             }
 
             return type;

@@ -289,13 +289,13 @@ namespace DTO.ModelHelpers
                 case EnumSwitchingOffType.UW1:
                     return EnumLockControlState.None;
                 case EnumSwitchingOffType.UW2:
-                    var totalState = HasAlarmState(alarmState);
+                    var hasAlarm = HasAlarmState(alarmState);
                     switch (switchingOffControl)
                     {
                         case EnumSwitchingOffControl.Deficien:
-                            return totalState ? EnumLockControlState.Lock : EnumLockControlState.None;
+                            return hasAlarm ? EnumLockControlState.Lock : EnumLockControlState.None;
                         case EnumSwitchingOffControl.Control:
-                            if (totalState)
+                            if (hasAlarm)
                             {
                                 return EnumLockControlState.Lock;
                             }
