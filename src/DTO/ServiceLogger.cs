@@ -10,8 +10,7 @@ namespace DTO
         /// </summary>
         public static void PrintMessage(this object msg)
         {
-            string log = string.Format("{0:HH:mm:ss.fff}>> {1}", DateTime.Now, msg);
-            Console.WriteLine(log);
+            Console.WriteLine(string.Format("{0:HH:mm:ss.fff}>> {1}", DateTime.Now, msg));
         }
     }
 }

@@ -17,9 +17,7 @@ namespace DTO.ModelHelpers
 
             // Comparison with a null intValue or null bounds is false, so such rows never match;
             // the first matching range wins when ranges overlap.
-            var formula = formulas.FirstOrDefault(q => q.FromValue <= intValue && intValue <= q.ToValue);
-
-            return formula;
+            return formulas.FirstOrDefault(q => q.FromValue <= intValue && intValue <= q.ToValue);
         }
 
         public static bool ApplyValue(string valueString, DetectorFormulaConfigEntity formula, out double? value, out string rawValue)
@@ -87,8 +85,7 @@ namespace DTO.ModelHelpers
                 formula = formula.Replace(variable, value);
             }
             // Compute evaluates the text as a DataColumn expression; "f*2+1" with f=5 gives 11.
-            var value2 = Convert.ToDouble(dataTableCaculateByFomula.Compute(formula, null));
-            return value2;
+            return Convert.ToDouble(dataTableCaculateByFomula.Compute(formula, null));
         }
 
         public static bool ValidateFormulas(List<DetectorFormulaConfigEntity> formulas, out string messageError)
@@ -125,8 +122,7 @@ namespace DTO.ModelHelpers
         {
             var minMax = GetMinMax(min, max);
 
-            var minMaxString = $"{minMax[0]} : {minMax[1]}";
-            return minMaxString;
+            return $"{minMax[0]} : {minMax[1]}";
         }
 
         /// <summary>
