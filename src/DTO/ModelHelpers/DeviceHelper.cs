@@ -14,16 +14,16 @@ namespace DTO.ModelHelpers
             // and null is shown as "---".
             if (timeReader == 8)
             {
-                return $"C";
+                return "C";
             }
             else if (timeReader == 48)
             {
-                return $"M";
+                return "M";
             }
             else
             if (timeReader == 240)
             {
-                return $"";
+                return "";
             }
 
             return timeReader?.ToString() ?? "---";
