@@ -7,7 +7,7 @@ namespace Torrinia.DTO
     public class EmailDTO
     {
         /// <summary>
-        /// EndereCheck do servidor SMTP
+        /// Endereço do servidor SMTP
         /// </summary>
         public string ServidorSmtp { get; set; }
 
